@@ -11,7 +11,27 @@ Public Class fLicenseInfoForm
         Close()
     End Sub
 
+    Private Sub fLicenseInfoForm_Load(sender As System.Object, e As System.EventArgs)
+        lblFeature.Text = LMInterface.Feature
+        lblVersion.Text = LMInterface.Version
+        lblType.Text = LMInterface.TypeOfLicense
+        lblDays.Text = CStr(AppLicense.NumberDaysLeft)
+        lblCriteria.Text = LMInterface.LockingCriteria
+        lblSelector.Text = LMInterface.Selector
+        lblCode.Text = LMInterface.LockingCode
+        lblServer.Text = LMInterface.Server
+        lblTotal.Text = CStr(LMInterface.TotalLicenses)
+    End Sub
+
     Private Sub cmdPrint_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrint.Click
+        ' The shown form is copied from the screen: Mono's DrawToBitmap leaves child controls out.
+        Using image As New Bitmap(ClientSize.Width, ClientSize.Height), document As New PrintDocument()
+            Using g As Graphics = Graphics.FromImage(image)
+                g.CopyFromScreen(PointToScreen(Point.Empty), Point.Empty, ClientSize)
+            End Using
+            AddHandler document.PrintPage, Sub(s As Object, args As PrintPageEventArgs) args.Graphics.DrawImage(image, args.MarginBounds.Location)
+            document.Print()
+        End Using
     End Sub
 End Class
 End Namespace
