@@ -7,7 +7,7 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace GalbeTia
 {
-    public class cApp
+    public class cApp : IGalbeTia
     {
         internal static string ApplicationFilesPath;
         internal static string ExecutableFilePath;
@@ -62,8 +62,8 @@ namespace GalbeTia
             }
 
             // ExecutableFilePath is still null here, so the getter resolves it from the assembly
-            // location and appends exactly one backslash.
-            ExecutableFilePath = GetExecutableFilePath;
+            // location; it is kept without the backslash that GetExecutableFilePath appends.
+            ExecutableFilePath = ExecutableFilePathNoBackslash;
         }
 
         private static void InitializeLicensee()
@@ -72,7 +72,7 @@ namespace GalbeTia
             string name;
             string rv = null;
 
-            S_Licensee licensee = Licensee;
+            ref S_Licensee licensee = ref Licensee;
 
             licensee.name = "";
             licensee.Company = "";
@@ -100,6 +100,86 @@ namespace GalbeTia
             {
                 licensee.Company = rv;
             }
+        }
+
+        public int CheckForLicense(Form parentForm, System.Drawing.Icon icon, ref int result)
+        {
+            RMSNew();
+
+            result = 0;
+
+            if (!string.IsNullOrEmpty(LMInterface.TypeOfLicense))
+            {
+                result = 1;
+
+                if (AppLicense.ShowMessage)
+                {
+                    using (var message = new fLicenseMsg())
+                    {
+                        message.Icon = icon;
+                        message.ShowDialog(parentForm);
+                    }
+                }
+            }
+
+            return 0;
+        }
+
+        public int CheckOnUpdate(ref int result)
+        {
+            result = RMSUpdate() ? 1 : 0;
+            return 0;
+        }
+
+        public int LicenseInfo()
+        {
+            using (var form = new fLicenseInfoForm())
+            {
+                form.ShowDialog();
+            }
+            return 0;
+        }
+
+        public int GetLockingCode(ref string lockingCode)
+        {
+            lockingCode = LMInterface.LockingCode;
+            return 0;
+        }
+
+        public int GetTypeOfLicense(ref string licenseType)
+        {
+            licenseType = LMInterface.TypeOfLicense;
+            return 0;
+        }
+
+        public int GetNumberDaysLeft(ref int daysLeft)
+        {
+            daysLeft = AppLicense.NumberDaysLeft;
+            return 0;
+        }
+
+        public int GetExpirationText(ref string expirationText)
+        {
+            expirationText = LMInterface.ExpirationText;
+            return 0;
+        }
+
+        public int GetCompanyName(ref string companyName)
+        {
+            companyName = Licensee.Company;
+            return 0;
+        }
+
+        public int GetLicenseeName(ref string licenseeName)
+        {
+            licenseeName = Licensee.name;
+            return 0;
+        }
+
+        public int Close()
+        {
+            BasicInteractionProvider.UnloadBasicInteraction();
+            return 0;
         }
 
         public static string GetExecutableFilePath
