@@ -97,7 +97,7 @@ Friend Module ModuleRegistryManager
 
         SetKeyValue = False
         If RegOpenKeyEx(hKey, sKeyName, 0, KEY_ALL_ACCESS, hOpenedKey) = 0 Then
-            If RegSetValueEx(hOpenedKey, sValueName, 0, REG_SZ, sValue, Len(sValue)) = 0 Then
+            If RegSetValueEx(hOpenedKey, sValueName, 0, REG_SZ, sValue, Text.Encoding.Default.GetByteCount(sValue) + 1) = 0 Then
                 SetKeyValue = True
             End If
             RegCloseKey(hOpenedKey)

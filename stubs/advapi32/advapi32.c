@@ -1,7 +1,8 @@
 /* Stand-in for the Windows registry calls of advapi32.dll, which Mono doesn't have.
  * Keys are folders under $REGISTRY_ROOT (default ~/.registry): a root key is a folder named like
  * HKEY_LOCAL_MACHINE, each backslash of a subkey a folder level. A REG_SZ value is a file named
- * after the value that holds its text; a trailing newline is not part of it. */
+ * after the value that holds its text; a trailing newline is not part of it, nor is the terminating
+ * NUL that RegSetValueExA is handed. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -9,6 +10,7 @@
 
 #define ERROR_SUCCESS 0
 #define ERROR_FILE_NOT_FOUND 2
+#define ERROR_ACCESS_DENIED 5
 #define ERROR_INVALID_HANDLE 6
 #define ERROR_MORE_DATA 234
 #define REG_SZ 1
@@ -48,6 +50,22 @@ int RegOpenKeyExA(int hKey, const char *lpSubKey, int ulOptions, int samDesired,
         }
     }
     return ERROR_FILE_NOT_FOUND;
+}
+
+/* Writes the cbData bytes of lpData, less a terminating NUL, into the value's file. */
+int RegSetValueExA(int hKey, const char *lpValueName, int Reserved, int dwType, const char *lpData, int cbData)
+{
+    char buffer[4096], path[4096];
+    const char *base = key_path(hKey, buffer, sizeof buffer);
+    FILE *file;
+    if (!base) return ERROR_INVALID_HANDLE;
+    snprintf(path, sizeof path, "%s/%s", base, lpValueName ? lpValueName : "");
+    file = fopen(path, "wb");
+    if (!file) return ERROR_ACCESS_DENIED;
+    if (cbData > 0 && lpData[cbData - 1] == '\0') cbData--;
+    fwrite(lpData, 1, cbData, file);
+    fclose(file);
+    return ERROR_SUCCESS;
 }
 
 int RegQueryValueExA(int hKey, const char *lpValueName, int lpReserved, int *lpType, char *lpData, int *lpcbData)

@@ -65,11 +65,11 @@ namespace GalbeTia
             {
                 if (lpdwDisposition == REG_CREATED_NEW_KEY)
                 {
-                    result = REG_OPENED_EXISTING_KEY;
+                    result = REG_CREATED_NEW_KEY;
                 }
                 else
                 {
-                    result = REG_CREATED_NEW_KEY;
+                    result = REG_OPENED_EXISTING_KEY;
                 }
 
                 // The handle is closed at once; callers get only the disposition code, never an
@@ -137,8 +137,8 @@ namespace GalbeTia
             // OR-ing 1 into 0x3f changes nothing, because bit 0 is already set.
             if ((RegOpenKeyEx(rootkey, ref ekey, 0, (int)(KEY_ALL_ACCESS | 1), ref hKey) == ERROR_SUCCESS))
             {
-                // cbData is Len(value), so the count excludes a terminating nul byte.
-                if ((RegSetValueEx(hKey, ref vname, 0, REG_SZ, ref value, Strings.Len(value)) == ERROR_SUCCESS))
+                // cbData counts the value's ANSI bytes and its terminating nul byte.
+                if ((RegSetValueEx(hKey, ref vname, 0, REG_SZ, ref value, System.Text.Encoding.Default.GetByteCount(value) + 1) == ERROR_SUCCESS))
                 {
                     result = true;
                 }

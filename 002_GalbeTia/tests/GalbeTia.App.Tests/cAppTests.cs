@@ -80,6 +80,16 @@ public class cAppTests
     }
 
     [Fact]
+    public void RegistryEditValueWritesTheWholeValue()
+    {
+        UseRegistry("Jane Doe", "Example Ltd");
+        int root = modRegistry.HKEY_LOCAL_MACHINE;
+        string key = Key.Substring(Key.IndexOf('/') + 1).Replace('/', '\\'), name = "Company Name", value = "M\u00fcller GmbH";
+        Assert.True(modRegistry.RegistryEditValue(ref root, ref key, ref name, ref value));
+        Assert.Equal(new[] { "Jane Doe", "M\u00fcller GmbH" }, Licensee(CheckedApp(out _)));
+    }
+
+    [Fact]
     public void CloseUnloadsTheBasicInteraction()
     {
         Assert.Equal(0, new cApp().Close());
