@@ -12,7 +12,7 @@ namespace ZENLELIX.NSL {
             this.callback = callback;
             callback.Initialize(this);
         }
-        private unsafe void a() {
+        private unsafe void FreeNativeState() {
             // Frees the native state once; a repeated Dispose finds it gone.
             if (nativeState != null) {
                 Marshal.FreeHGlobal((IntPtr)nativeState);
@@ -25,7 +25,7 @@ namespace ZENLELIX.NSL {
         /// The native response record: the error code as a 4-byte int at offset 0, then at offset 8
         /// the external message as a UTF-16 string record (NativeRecord32E).
         /// </summary>
-        internal unsafe void a(NativeRecord120* content) {
+        internal unsafe void LoadFromNative(NativeRecord120* content) {
             ErrorCode = *(int*)content;
             ExternalMessage = Util.to_String((NativeRecord32E*)((byte*)content + 8));
         }

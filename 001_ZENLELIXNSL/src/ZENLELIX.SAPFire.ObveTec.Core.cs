@@ -75,7 +75,7 @@ namespace ZENLELIX.NSL {
         /// </summary>
         protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool disposing) {
             if (disposing) {
-                a();
+                FreeNativeState();
             }
         }
         public void Dispose() {
@@ -119,7 +119,7 @@ namespace ZENLELIX.NSL {
         internal unsafe void LoadFromNative(NativeRecord160* content) {
             // This reinterprets the pointer as the base record type. The base part must be laid
             // out at the very start of the larger record.
-            base.a((NativeRecord120*)content);
+            base.LoadFromNative((NativeRecord120*)content);
         }
         [HandleProcessCorruptedStateExceptions]
         protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool disposing) {
