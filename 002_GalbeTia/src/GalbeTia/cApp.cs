@@ -1,9 +1,6 @@
 using System;
-using System.IO;
-using System.Linq;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 
 namespace GalbeTia
 {
@@ -204,7 +201,7 @@ namespace GalbeTia
                     // trimmed to "C:" and callers add it back.
                     if (Strings.Right(ExecutableFilePath, 1) == "\\")
                     {
-                        ExecutableFilePath = ExecutableFilePath.Substring(0, ExecutableFilePath.Count() - 1);
+                        ExecutableFilePath = ExecutableFilePath.Substring(0, ExecutableFilePath.Length - 1);
                     }
                 }
                 return ExecutableFilePath;
