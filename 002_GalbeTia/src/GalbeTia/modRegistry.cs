@@ -1,5 +1,4 @@
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System.Runtime.InteropServices;
 
 namespace GalbeTia
@@ -60,7 +59,7 @@ namespace GalbeTia
             string lpClass = null; int lpdwDisposition = 0; int hKey = 0;
 
             // Returns 0 when the key cannot be created or opened.
-            if ((RegCreateKeyEx(rootkey, ref newkey, 0, ref lpClass, REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, ref hKey, ref lpdwDisposition) == ERROR_SUCCESS))
+            if (RegCreateKeyEx(rootkey, ref newkey, 0, ref lpClass, REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, ref hKey, ref lpdwDisposition) == ERROR_SUCCESS)
             {
                 if (lpdwDisposition == REG_CREATED_NEW_KEY)
                 {
@@ -88,7 +87,7 @@ namespace GalbeTia
 
             bool result = false;
 
-            if ((RegOpenKeyEx(rootkey, ref qkey, 0, KEY_READ, ref hKey) == ERROR_SUCCESS))
+            if (RegOpenKeyEx(rootkey, ref qkey, 0, KEY_READ, ref hKey) == ERROR_SUCCESS)
             {
                 string vData = Strings.Space(512);
 
@@ -108,7 +107,7 @@ namespace GalbeTia
                             // Finds the first nul written by the API. If none is found, i ends at
                             // 513 and all 512 characters are kept, including unused padding
                             // spaces.
-                            if (Operators.CompareString(Strings.Mid(vData, i, 1), (string) Constants.vbNullChar, false) == 0)
+                            if (Strings.Mid(vData, i, 1) == Constants.vbNullChar)
                             {
                                 break;
                             }
@@ -134,10 +133,10 @@ namespace GalbeTia
             bool result = false;
 
             // OR-ing 1 into 0x3f changes nothing, because bit 0 is already set.
-            if ((RegOpenKeyEx(rootkey, ref ekey, 0, (int)(KEY_ALL_ACCESS | 1), ref hKey) == ERROR_SUCCESS))
+            if (RegOpenKeyEx(rootkey, ref ekey, 0, KEY_ALL_ACCESS | 1, ref hKey) == ERROR_SUCCESS)
             {
                 // cbData counts the value's ANSI bytes and its terminating nul byte.
-                if ((RegSetValueEx(hKey, ref vname, 0, REG_SZ, ref value, System.Text.Encoding.Default.GetByteCount(value) + 1) == ERROR_SUCCESS))
+                if (RegSetValueEx(hKey, ref vname, 0, REG_SZ, ref value, System.Text.Encoding.Default.GetByteCount(value) + 1) == ERROR_SUCCESS)
                 {
                     result = true;
                 }
@@ -158,9 +157,9 @@ namespace GalbeTia
 
             // A null subkey opens rootkey itself, so delkey is resolved relative to the root.
             // RegDeleteKey fails if delkey still has subkeys.
-            if ((RegOpenKeyEx(rootkey, ref nullPtr, 0, KEY_ALL_ACCESS, ref hKey) == ERROR_SUCCESS))
+            if (RegOpenKeyEx(rootkey, ref nullPtr, 0, KEY_ALL_ACCESS, ref hKey) == ERROR_SUCCESS)
             {
-                if ((RegDeleteKey(hKey, ref delkey) == ERROR_SUCCESS))
+                if (RegDeleteKey(hKey, ref delkey) == ERROR_SUCCESS)
                 {
                     result = true;
                 }
