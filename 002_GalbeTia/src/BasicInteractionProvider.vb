@@ -23,7 +23,7 @@ Friend Class BasicInteractionProvider
     ''' </summary>
     Public Shared Sub UnloadBasicInteraction()
         If s_BasicInteraction IsNot Nothing Then
-            DirectCast(s_BasicInteraction, IDisposable).Dispose()
+            s_BasicInteraction.Dispose()
             s_BasicInteraction = Nothing
         End If
         s_BasicTranslation = Nothing

@@ -52,7 +52,7 @@ Friend Module ModuleRegistryManager
         Dim lDisposition As Integer
 
         CreateNewKey = 0
-        If RegCreateKeyEx(hKey, sNewKeyName, 0, vbNullString, REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, hNewKey, lDisposition) = 0 Then
+        If RegCreateKeyEx(hKey, sNewKeyName, 0, vbNullString, REG_OPTION_NON_VOLATILE, KEY_ALL_ACCESS, 0, hNewKey, lDisposition) = ERROR_NONE Then
             If lDisposition = REG_CREATED_NEW_KEY Then
                 CreateNewKey = 2
             Else
@@ -73,11 +73,11 @@ Friend Module ModuleRegistryManager
         Dim i As Integer
 
         QueryValue = False
-        If RegOpenKeyEx(hKey, sKeyName, 0, KEY_READ, hOpenedKey) = 0 Then
+        If RegOpenKeyEx(hKey, sKeyName, 0, KEY_READ, hOpenedKey) = ERROR_NONE Then
             sBuffer = Space(512)
             ' The buffer holds 512 bytes, so a longer value makes the read fail and the function
             ' returns False.
-            If RegQueryValueEx(hOpenedKey, sValueName, 0, lValueType, sBuffer, 512) = 0 Then
+            If RegQueryValueEx(hOpenedKey, sValueName, 0, lValueType, sBuffer, 512) = ERROR_NONE Then
                 If lValueType = REG_SZ Then
                     ' Trims at the first NUL. With none, i ends at 513 and all 512 characters are
                     ' kept. For "abc" plus a NUL, i is 4 and Left keeps 3.
@@ -96,8 +96,8 @@ Friend Module ModuleRegistryManager
         Dim hOpenedKey As Integer
 
         SetKeyValue = False
-        If RegOpenKeyEx(hKey, sKeyName, 0, KEY_ALL_ACCESS, hOpenedKey) = 0 Then
-            If RegSetValueEx(hOpenedKey, sValueName, 0, REG_SZ, sValue, Text.Encoding.Default.GetByteCount(sValue) + 1) = 0 Then
+        If RegOpenKeyEx(hKey, sKeyName, 0, KEY_ALL_ACCESS, hOpenedKey) = ERROR_NONE Then
+            If RegSetValueEx(hOpenedKey, sValueName, 0, REG_SZ, sValue, Text.Encoding.Default.GetByteCount(sValue) + 1) = ERROR_NONE Then
                 SetKeyValue = True
             End If
             RegCloseKey(hOpenedKey)
@@ -110,8 +110,8 @@ Friend Module ModuleRegistryManager
         DeleteKey = False
         ' Opens hKey itself (no subkey) and deletes sKeyName beneath it. RegDeleteKey fails on a
         ' key that still has subkeys.
-        If RegOpenKeyEx(hKey, vbNullString, 0, KEY_ALL_ACCESS, hOpenedKey) = 0 Then
-            If RegDeleteKey(hOpenedKey, sKeyName) = 0 Then
+        If RegOpenKeyEx(hKey, vbNullString, 0, KEY_ALL_ACCESS, hOpenedKey) = ERROR_NONE Then
+            If RegDeleteKey(hOpenedKey, sKeyName) = ERROR_NONE Then
                 DeleteKey = True
             End If
             RegCloseKey(hOpenedKey)
