@@ -9,7 +9,7 @@ Public Class fLicenseMsg
 
     End Sub
 
-    Private Sub frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub fLicenseMsg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim licType As String
         'Read sentinel key dll and  get  TypeOfLicense string
